@@ -1,0 +1,63 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The main window as the program shows it, with settings back at their defaults, and the
+''' means to answer the modal windows that it opens (message boxes, file dialogs, About).
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly Form As QRMemoP.frmQRMemoP
+
+    Protected Sub New()
+        QRMemoP.My.MySettings.Default.Reset()
+        Form = New QRMemoP.frmQRMemoP
+        Form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Dispose()
+    End Sub
+
+    ''' <summary>Runs act; each window that opens meanwhile is handed once to answer, which closes it.</summary>
+    Friend Shared Sub WhileOpen(act As Action, answer As Action(Of Form))
+        Dim seen As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If f.Visible AndAlso Not seen.Contains(f) Then
+                                       seen.Add(f)
+                                       answer(f)
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The texts of the message boxes that act shows, each closed with its default button.</summary>
+    Friend Shared Function Messages(act As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        WhileOpen(act, Sub(f)
+                           texts.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                           f.Close()
+                       End Sub)
+        Return texts
+    End Function
+
+    ''' <summary>Pumps the form's messages until done holds or five seconds pass.</summary>
+    Friend Shared Function WaitFor(done As Func(Of Boolean)) As Boolean
+        Dim until As Date = Now.AddSeconds(5)
+        Do Until done() OrElse Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return done()
+    End Function
+End Class
