@@ -158,7 +158,7 @@ Public Class frmQRMemoP
     End Sub
 
     Private Sub cmbComPort_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbComPort.SelectedIndexChanged
-        If Not Me.IsOpenSerial() Then
+        If Me.cmbComPort.SelectedIndex >= 0 AndAlso Not Me.IsOpenSerial() Then
             MsgBox("指定のシリアルポートがオープンできません。", MsgBoxStyle.Exclamation)
             Me.cmbComPort.Text = String.Empty
         End If
@@ -309,7 +309,7 @@ Public Class frmQRMemoP
                 AvailSerial = False
                 ' Clearing the port name makes later timer retries return False at once until a
                 ' port is chosen again.
-                Me.cmbComPort.Text = String.Empty
+                Me.cmbComPort.SelectedIndex = -1
                 Me.txtStatus.Text = "COM:Close"
             End Try
         End If

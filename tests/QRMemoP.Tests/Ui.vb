@@ -10,15 +10,30 @@ Public MustInherit Class FormTest
     Implements IDisposable
 
     Protected ReadOnly Form As QRMemoP.frmQRMemoP
+    ''' <summary>The serial port that the scanner stand-in makes, and the feed that it sends.</summary>
+    Protected Const Port As String = "/dev/ttyUSB9"
+    Protected ReadOnly Feed As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    Private ReadOnly Line As Process
 
-    Protected Sub New()
+    Protected Sub New(Optional scanner As Boolean = False)
         QRMemoP.My.MySettings.Default.Reset()
+        If scanner Then
+            Line = Process.Start(New ProcessStartInfo("bash", "scanner.sh " & Port & " " & Feed) With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
+            Assert.True(WaitFor(Function() IO.File.Exists(Port)))
+        End If
         Form = New QRMemoP.frmQRMemoP
         Form.Show()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Dispose()
+        StopLine()
+    End Sub
+
+    Protected Sub StopLine()
+        If Line Is Nothing OrElse Line.HasExited Then Return
+        Process.Start("kill", Line.Id.ToString()).WaitForExit()
+        Line.WaitForExit()
     End Sub
 
     ''' <summary>Runs act; each window that opens meanwhile is handed once to answer, which closes it.</summary>
@@ -41,12 +56,21 @@ Public MustInherit Class FormTest
         End Try
     End Sub
 
-    ''' <summary>The texts of the message boxes that act shows, each closed with its default button.</summary>
-    Friend Shared Function Messages(act As Action) As List(Of String)
+    ''' <summary>
+    ''' The texts of the message boxes that act shows, each closed; a file dialog is answered with
+    ''' the path chosen.
+    ''' </summary>
+    Friend Shared Function Messages(act As Action, Optional chosen As String = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         WhileOpen(act, Sub(f)
-                           texts.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                           f.Close()
+                           Dim text As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                           If text Is Nothing Then
+                               f.ActiveControl.Text = chosen
+                               CType(f.AcceptButton, Button).PerformClick()
+                           Else
+                               texts.Add(text.GetValue(f))
+                               f.Close()
+                           End If
                        End Sub)
         Return texts
     End Function
