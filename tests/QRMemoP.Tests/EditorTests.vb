@@ -83,4 +83,25 @@ Public Class EditorTests
         Assert.True(Form.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub J7_SaveAndOpenThroughTheDialogsRememberTheFile()
+        Dim dir As String = IO.Directory.CreateDirectory(Feed).FullName
+        Dim saved As String = IO.Path.Combine(dir, "memo.txt"), locked As String = IO.Path.Combine(dir, "locked.txt")
+        Form.edtQrData.Text = "メモ 1"
+        Assert.Empty(Messages(Sub() Form.mnuFileSave.PerformClick(), saved))
+        Assert.Equal("メモ 1", IO.File.ReadAllText(saved))
+        Assert.Equal(saved, QRMemoP.My.MySettings.Default.IniFileName)
+        Form.edtQrData.Text = ""
+        Assert.Empty(Messages(Sub() Form.mnuFileOpen.PerformClick(), saved))
+        Assert.Equal("メモ 1", Form.edtQrData.Text)
+        ' A file that another program holds can't be read: the editor and the name stay.
+        IO.File.WriteAllText(locked, "other")
+        Using IO.File.Open(locked, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            Assert.Equal({"ファイル読み込みに失敗しました。"}, Messages(Sub() Form.mnuFileOpen.PerformClick(), locked))
+        End Using
+        Assert.Equal("メモ 1", Form.edtQrData.Text)
+        Assert.Equal(saved, QRMemoP.My.MySettings.Default.IniFileName)
+        IO.Directory.Delete(dir, True)
+    End Sub
+
 End Class

@@ -16,7 +16,7 @@ Public MustInherit Class FormTest
     Private ReadOnly Line As Process
 
     Protected Sub New(Optional scanner As Boolean = False)
-        QRMemoP.My.MySettings.Default.Reset()
+        FirstStart()
         If scanner Then
             Line = Process.Start(New ProcessStartInfo("bash", "scanner.sh " & Port & " " & Feed) With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
             Assert.True(WaitFor(Function() IO.File.Exists(Port)))
@@ -34,6 +34,14 @@ Public MustInherit Class FormTest
         If Line Is Nothing OrElse Line.HasExited Then Return
         Process.Start("kill", Line.Id.ToString()).WaitForExit()
         Line.WaitForExit()
+    End Sub
+
+    ''' <summary>Settings as at the program's first start: none saved yet.</summary>
+    Friend Shared Sub FirstStart()
+        For Each saved As String In IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", IO.SearchOption.AllDirectories)
+            If saved.Contains("QRMemoP.Tests") Then IO.File.Delete(saved)
+        Next
+        QRMemoP.My.MySettings.Default.Reload()
     End Sub
 
     ''' <summary>Runs act; each window that opens meanwhile is handed once to answer, which closes it.</summary>
