@@ -85,7 +85,7 @@ Public Class EditorTests
 
     <Fact>
     Public Sub J7_SaveAndOpenThroughTheDialogsRememberTheFile()
-        Dim dir As String = IO.Directory.CreateDirectory(Feed).FullName
+        Dim dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         Dim saved As String = IO.Path.Combine(dir, "memo.txt"), locked As String = IO.Path.Combine(dir, "locked.txt")
         Form.edtQrData.Text = "メモ 1"
         Assert.Empty(Messages(Sub() Form.mnuFileSave.PerformClick(), saved))
