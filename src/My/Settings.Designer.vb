@@ -46,7 +46,7 @@ Namespace My
       
       <Global.System.Configuration.UserScopedSettingAttribute(),  _
        Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-       Global.System.Configuration.DefaultSettingValueAttribute("192168000002")>  _
+       Global.System.Configuration.DefaultSettingValueAttribute("192.168.000.002")>  _
       Public Property IniPrinterIp() As String
          Get
             Return CType(Me("IniPrinterIp"),String)

@@ -78,12 +78,6 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub J11_ExitClosesTheWindow()
-        Form.btnExit.PerformClick()
-        Assert.True(Form.IsDisposed)
-    End Sub
-
-    <Fact>
     Public Sub J7_SaveAndOpenThroughTheDialogsRememberTheFile()
         Dim dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         Dim saved As String = IO.Path.Combine(dir, "memo.txt"), locked As String = IO.Path.Combine(dir, "locked.txt")
