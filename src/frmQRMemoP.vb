@@ -137,7 +137,8 @@ Public Class frmQRMemoP
     Private Sub edtPrinterIp_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles edtPrinterIp.Validating
         Try
             '文字列からIPAddressオブジェクトの作成
-            Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse(Me.edtPrinterIp.Text)
+            ' Leading zeros, which the mask pads each group with, are dropped: Parse reads them as octal.
+            Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse(System.Text.RegularExpressions.Regex.Replace(Me.edtPrinterIp.Text, "0*(\d+)", "$1"))
         Catch ex As Exception
             MsgBox("認識できないNetIPアドレスです。", MsgBoxStyle.Information)
             ' Cancelling keeps focus in the field until the text parses as an address.
@@ -146,11 +147,11 @@ Public Class frmQRMemoP
     End Sub
 
     Private Sub edtPrinterPort_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles edtPrinterPort.Validating
-        ' OrElse stops before CInt when the text is empty or not numeric, so the conversion only
-        ' sees numeric text of at most five characters.
+        ' OrElse stops before CDbl when the text is empty or not numeric; CDbl also takes numeric
+        ' text beyond Integer's range, such as 9E+09.
         If String.IsNullOrEmpty(Me.edtPrinterPort.Text) OrElse
             Not IsNumeric(Me.edtPrinterPort.Text) OrElse
-            CInt(Me.edtPrinterPort.Text) < 0 OrElse CInt(Me.edtPrinterPort.Text) > 65535 Then
+            CDbl(Me.edtPrinterPort.Text) < 0 OrElse CDbl(Me.edtPrinterPort.Text) > 65535 Then
             MsgBox("認識できないNetPortアドレスです。", MsgBoxStyle.Information)
             e.Cancel = True
         End If
@@ -266,7 +267,7 @@ Public Class frmQRMemoP
             'TcpClientを作成し、サーバーと接続する
             Using tcp As New System.Net.Sockets.TcpClient
                 tcp.Connect(New System.Net.IPEndPoint(
-                    System.Net.IPAddress.Parse(My.Settings.IniPrinterIp), CInt(My.Settings.IniPrinterPort)))
+                    System.Net.IPAddress.Parse(System.Text.RegularExpressions.Regex.Replace(My.Settings.IniPrinterIp, "0*(\d+)", "$1")), CInt(My.Settings.IniPrinterPort)))
 
                 ' 通信タイムアウトの設定
                 tcp.ReceiveTimeout = 3000
@@ -277,13 +278,14 @@ Public Class frmQRMemoP
                     trmStream.Write(byteSend, 0, byteSend.Length)
                 End Using
             End Using
-            ' True only when the whole buffer was written without one of the two caught
-            ' exceptions.
+            ' True only when the whole buffer was written without an exception.
             ret = True
         Catch ex As System.ArgumentNullException
             MsgBox("通信エラー" + vbCrLf + "[NullException]" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation)
         Catch ex As System.Net.Sockets.SocketException
             MsgBox("通信エラー" + vbCrLf + "[SocketException]" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation)
+        Catch ex As Exception
+            MsgBox("通信エラー" + vbCrLf + "[" + ex.GetType.Name + "]" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
         Return ret

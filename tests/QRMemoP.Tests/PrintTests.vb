@@ -68,9 +68,14 @@ Public Class PrintTests
     End Sub
 
     <Fact>
-    Public Sub PrintWithNoPrinterListeningReportsTheError()
+    Public Sub PrintWithNoPrinterListeningOrABadAddressReportsTheError()
         Printer.Stop()
         Form.edtQrData.Text = "memo"
+        Assert.StartsWith("通信エラー", Assert.Single(Messages(Sub() Form.btnPrint.PerformClick())))
+        Form.edtPrinterIp.Text = "127.000.000"
+        Assert.StartsWith("通信エラー", Assert.Single(Messages(Sub() Form.btnPrint.PerformClick())))
+        Form.edtPrinterIp.Text = "127.000.000.001"
+        Form.edtPrinterPort.Text = "70000"
         Assert.StartsWith("通信エラー", Assert.Single(Messages(Sub() Form.btnPrint.PerformClick())))
     End Sub
 
@@ -79,7 +84,7 @@ Public Class PrintTests
         Dim valid As Boolean
         Assert.Empty(Messages(Sub() valid = Form.ValidateChildren()))
         Assert.True(valid)
-        For Each bad As String In {"", "abc", "-1", "65536"}
+        For Each bad As String In {"", "abc", "-1", "65536", "9E+09"}
             Form.edtPrinterPort.Text = bad
             Assert.Equal({"認識できないNetPortアドレスです。"}, Messages(Sub() valid = Form.ValidateChildren()))
             Assert.False(valid)
