@@ -137,8 +137,7 @@ Public Class frmQRMemoP
     Private Sub edtPrinterIp_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles edtPrinterIp.Validating
         Try
             '文字列からIPAddressオブジェクトの作成
-            ' Leading zeros, which the mask pads each group with, are dropped: Parse reads them as octal.
-            Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse(System.Text.RegularExpressions.Regex.Replace(Me.edtPrinterIp.Text, "0*(\d+)", "$1"))
+            Dim ip As System.Net.IPAddress = ParsePrinterIp(Me.edtPrinterIp.Text)
         Catch ex As Exception
             MsgBox("認識できないNetIPアドレスです。", MsgBoxStyle.Information)
             ' Cancelling keeps focus in the field until the text parses as an address.
@@ -256,6 +255,11 @@ Public Class frmQRMemoP
         Call SendTcpClient(buf.ToArray)
     End Sub
 
+    Private Shared Function ParsePrinterIp(ByVal text As String) As System.Net.IPAddress
+        ' Leading zeros, which the mask pads each group with, are dropped: Parse reads them as octal.
+        Return System.Net.IPAddress.Parse(System.Text.RegularExpressions.Regex.Replace(text, "0*(\d+)", "$1"))
+    End Function
+
     Private Function SendTcpClient(ByVal mesSend As String) As Boolean
         Return SendTcpClient(System.Text.Encoding.GetEncoding("shift_jis").GetBytes(mesSend))
     End Function
@@ -267,7 +271,7 @@ Public Class frmQRMemoP
             'TcpClientを作成し、サーバーと接続する
             Using tcp As New System.Net.Sockets.TcpClient
                 tcp.Connect(New System.Net.IPEndPoint(
-                    System.Net.IPAddress.Parse(System.Text.RegularExpressions.Regex.Replace(My.Settings.IniPrinterIp, "0*(\d+)", "$1")), CInt(My.Settings.IniPrinterPort)))
+                    ParsePrinterIp(My.Settings.IniPrinterIp), CInt(My.Settings.IniPrinterPort)))
 
                 ' 通信タイムアウトの設定
                 tcp.ReceiveTimeout = 3000
