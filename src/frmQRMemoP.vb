@@ -209,13 +209,13 @@ Public Class frmQRMemoP
         Dim buffer As New List(Of Byte)
 
         '先頭の初期化コマンド
-        buffer.AddRange(New Byte() {&H1B, &H53, &H1B, &H32, _
-                                    &H1B, &H52, &H8, _
-                                    &H1B, &H74, &H1, _
+        buffer.AddRange(New Byte() {ESC, &H53, ESC, &H32, _
+                                    ESC, &H52, &H8, _
+                                    ESC, &H74, &H1, _
                                     &H1C, &H26, _
                                     &H1C, &H43, &H1, _
                                     &H1C, &H28, &H41, &H2, &H0, &H30, &H1, _
-                                    &H1B, &H4D, &H1})
+                                    ESC, &H4D, &H1})
 
         'QRデータを指定する
         buffer.AddRange(New Byte() {&H1D, &H28, &H6B, (newData.Length + 3) Mod 256, (newData.Length + 3) \ 256, &H31, &H50, &H30})
