@@ -1,10 +1,8 @@
-Imports System.Text.RegularExpressions
-
 Public Class EditorTests
     Inherits FormTest
 
     <Fact>
-    Public Sub J3_CountersShowShiftJisBytesAndHash()
+    Public Sub CountersShowShiftJisBytesAndHash()
         Form.edtQrData.Text = "QRメモ abc"
         Assert.Equal("10", Form.txtCharCount.Text)
         Assert.Equal("QRメモ abc".GetHashCode().ToString("X8"), Form.txtHash.Text)
@@ -15,7 +13,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub J8_EditMenuWorksOnSelectionOrWholeText()
+    Public Sub EditMenuWorksOnSelectionOrWholeText()
         Form.edtQrData.Text = "abcdef"
         Form.edtQrData.Select(1, 2)
         Form.mnuCut.PerformClick()
@@ -42,7 +40,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub J9_TimestampStartsANewLineOnlyAfterText()
+    Public Sub TimestampStartsANewLineOnlyAfterText()
         Form.btnDateAdd.PerformClick()
         Assert.Matches("^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$", Form.edtQrData.Text)
         Form.edtQrData.Text = "memo"
@@ -51,7 +49,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub J10_AboutShowsTitleVersionAndCopyright()
+    Public Sub AboutShowsTitleVersionAndCopyright()
         Dim about As QRMemoP.frmAbout = Nothing
         Dim shown As String = Nothing
         WhileOpen(Sub() Form.mnuAbout.PerformClick(),
@@ -65,7 +63,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub J6_FormFieldsChangeTheSettings()
+    Public Sub FormFieldsChangeTheSettings()
         Form.cmbQrErc.SelectedItem = "H"
         Form.nudQrPixel.Value = 7
         Form.nudPrintQty.Value = 3
@@ -78,7 +76,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub J7_SaveAndOpenThroughTheDialogsRememberTheFile()
+    Public Sub SaveAndOpenThroughTheDialogsRememberTheFile()
         Dim dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         Dim saved As String = IO.Path.Combine(dir, "memo.txt"), locked As String = IO.Path.Combine(dir, "locked.txt")
         Form.edtQrData.Text = "メモ 1"

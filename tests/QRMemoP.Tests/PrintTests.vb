@@ -39,7 +39,7 @@ Public Class PrintTests
     End Function
 
     <Fact>
-    Public Sub J4_PrintSendsEveryCopyOfTheLabelInOneConnection()
+    Public Sub PrintSendsEveryCopyOfTheLabelInOneConnection()
         Form.edtQrData.Text = "QRメモ" & StrDup(148, "あ") ' 302 Shift-JIS bytes: lengths 47 and 1
         Form.nudQrPixel.Value = 6
         Form.chkPrintHRI.Checked = True
@@ -80,7 +80,7 @@ Public Class PrintTests
     End Sub
 
     <Fact>
-    Public Sub J5_IpAndPortFieldsRefuseBadText()
+    Public Sub IpAndPortFieldsRefuseBadText()
         Dim valid As Boolean
         Assert.Empty(Messages(Sub() valid = Form.ValidateChildren()))
         Assert.True(valid)

@@ -6,7 +6,7 @@ Public Class ScanTests
     End Sub
 
     <Fact>
-    Public Sub J2_ChosenPortOpensAndScanReplacesTheText()
+    Public Sub ChosenPortOpensAndScanReplacesTheText()
         Form.cmbComPort.SelectedItem = Port
         Assert.Equal(Port & ":Open", Form.txtStatus.Text)
         Assert.Equal(Port, QRMemoP.My.MySettings.Default.IniComPort)
@@ -29,7 +29,7 @@ Public Class ScanTests
     End Sub
 
     <Fact>
-    Public Sub J11_ExitClosesTheWindowAndThePort()
+    Public Sub ExitClosesTheWindowAndThePort()
         Form.cmbComPort.SelectedItem = Port
         Assert.True(Form.SerialPort1.IsOpen)
         Form.btnExit.PerformClick()

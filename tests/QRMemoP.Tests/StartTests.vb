@@ -1,7 +1,7 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub J1_SplashThenMainWindowAndSettingsSavedOnExit()
+    Public Sub SplashThenMainWindowAndSettingsSavedOnExit()
         FormTest.FirstStart()
         Dim splashText As String = Nothing, main As QRMemoP.frmQRMemoP = Nothing
         FormTest.WhileOpen(Sub() QRMemoP.My.MyProject.Application.Run(New String() {}),
